@@ -1,0 +1,7 @@
+Namespace Registration_Form
+    Module Program
+        Sub Main()
+            Application.Run(New frmRegistrationForm())
+        End Sub
+    End Module
+End Namespace
