@@ -4,13 +4,13 @@ Imports Registration_Form
 
 ' The window as Sub Main creates it, shown under the X display that the tests run with.
 Public Class FormTests
-    Private Shared Function OpenForm() As frmRegistrationForm
+    Friend Shared Function OpenForm() As frmRegistrationForm
         Dim form As New frmRegistrationForm()
         form.Show()
         Return form
     End Function
 
-    Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
+    Friend Shared Function Find(Of T As Control)(form As Form, name As String) As T
         Return DirectCast(form.Controls.Find(name, True)(0), T)
     End Function
 
