@@ -48,4 +48,44 @@ Public Class RegistrationTests
             Assert.Equal("Please SMS Below Number to Us On +91 5555 0100 00" & vbNewLine & vbNewLine & "01235432", message)
         End Using
     End Sub
+
+    ' The messages that the mail stand-in (stubs/smtp_server.py) has written to the MAILBOX folder.
+    Private Shared Function Delivered() As String()
+        Return Directory.GetFiles(Environment.GetEnvironmentVariable("MAILBOX")).OrderBy(Function(name) name).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub OnlineMailsTheDetailsAndTheKey()
+        Using form As frmRegistrationForm = FormTests.OpenForm()
+            FormTests.Find(Of TextBox)(form, "txtName").Text = "Sunrise Traders"
+            FormTests.Find(Of TextBox)(form, "txtAddress").Text = "12 Market Road"
+            FormTests.Find(Of TextBox)(form, "txtContact").Text = "5550100"
+            FormTests.Find(Of TextBox)(form, "txtEmailID").Text = "owner@sunrise.example"
+            FormTests.Find(Of ComboBox)(form, "cboSoftware").SelectedItem = "Hospital Management (s-Hospital)"
+            FormTests.Find(Of ComboBox)(form, "cboBusiness").SelectedItem = "Nursing Homes"
+            FormTests.Find(Of TextBox)(form, "txtDrive").Text = "D"
+            FormTests.Find(Of TextBox)(form, "txtUsers").Text = "3"
+            Dim before As Integer = Delivered().Length
+            Assert.Equal("Online Registration Successful.", ClickAndReadMessage(FormTests.Find(Of Button)(form, "btnOnline")))
+            Dim mails As String() = Delivered()
+            Assert.Equal(before + 1, mails.Length)
+            Dim mail As String = File.ReadAllText(mails.Last())
+            For Each line As String In {"Subject: Registration for Hospital Management (s-Hospital) AND Business Nursing Homes",
+                                        "Company Name: Sunrise Traders", "Address: 12 Market Road", "Phone No: 5550100",
+                                        "EmailID: owner@sunrise.example", "Software: Hospital Management (s-Hospital)",
+                                        "Business: Nursing Homes", "Drive: D", "Key: 01235432", "Users: 3"}
+                Assert.Contains(line & vbCrLf, mail)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OnlineWithAnUnknownDriveSaysTryAgainAndSendsNothing()
+        Using form As frmRegistrationForm = FormTests.OpenForm()
+            FormTests.Find(Of TextBox)(form, "txtDrive").Text = "Z"
+            Dim before As Integer = Delivered().Length
+            Assert.Equal("Try Again.", ClickAndReadMessage(FormTests.Find(Of Button)(form, "btnOnline")))
+            Assert.Equal(before, Delivered().Length)
+        End Using
+    End Sub
 End Class
