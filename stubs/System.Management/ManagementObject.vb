@@ -19,7 +19,6 @@ Public Class ManagementObject
         For Each line As String In File.ReadAllLines(Environment.GetEnvironmentVariable("LOGICAL_DISKS"))
             Dim fields As String() = line.Split(New Char() {" "c, ControlChars.Tab}, StringSplitOptions.RemoveEmptyEntries)
             If fields.Length = 2 AndAlso String.Equals(fields(0), deviceId, StringComparison.OrdinalIgnoreCase) Then
-                properties("DeviceID") = fields(0)
                 properties("VolumeSerialNumber") = fields(1)
                 Return
             End If
