@@ -6,14 +6,14 @@ using System.Web.Mvc;
 
 namespace Registration_Form.Models
 {
+    [MetadataType(typeof(StudentValidation.StudentMetaData))]
+    public partial class Student
+    {
+        public string CourseName { get; set; }
+    }
+
     public partial class StudentValidation
     {
-        [MetadataType(typeof(StudentMetaData))]
-        public partial class Student
-        {
-            public string CourseName { get; set; }
-        }
-
         public class StudentMetaData
         {
             [Key]
