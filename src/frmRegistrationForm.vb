@@ -8,7 +8,7 @@ Public Class frmRegistrationForm
         Me.Close()
     End Sub
 
-    Private Sub cmdSave_Click(sender As System.Object, e As System.EventArgs) Handles cmdOffline.Click
+    Private Sub cmdOffline_Click(sender As System.Object, e As System.EventArgs) Handles cmdOffline.Click
         MsgBox("Please SMS Below Number to Us On +91 5555 0100 00" + vbNewLine + vbNewLine + GetHDDSerialNumber(txtDrive.Text), MsgBoxStyle.OkOnly, "Key of Success")
     End Sub
 
