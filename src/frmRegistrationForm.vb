@@ -32,46 +32,46 @@ Public Class frmRegistrationForm
         ' Get throws when no logical disk has that DeviceID, so callers get an exception rather
         ' than an empty key.
         disk.Get()
-        Dim K1 As String = disk("VolumeSerialNumber").ToString
-        Dim K As String = ""
-        Dim H As String = ""
+        Dim serial As String = disk("VolumeSerialNumber").ToString
+        Dim letterDigits As String = ""
+        Dim digits As String = ""
 
         ' Mid is 1-based, so the loop runs from 1 to Length to cover every character.
-        For E As Integer = 1 To K1.Length
+        For i As Integer = 1 To serial.Length
             ' Only the characters 0 to 9 pass here; everything else goes to the letter table
             ' below.
-            If IsNumeric(Mid(K1, E, 1)) = True Then
-                H += Mid(K1, E, 1)
+            If IsNumeric(Mid(serial, i, 1)) = True Then
+                digits += Mid(serial, i, 1)
             Else
                 ' Only upper-case A to Z are matched. Any other character adds nothing, so the key
                 ' can be shorter than the serial.
-                If Mid(K1, E, 1) = "A" Then
-                    K += CStr(0)
-                ElseIf Mid(K1, E, 1) = "B" Or Mid(K1, E, 1) = "K" Or Mid(K1, E, 1) = "T" Then
-                    K += CStr(1)
-                ElseIf Mid(K1, E, 1) = "C" Or Mid(K1, E, 1) = "L" Or Mid(K1, E, 1) = "U" Then
-                    K += CStr(2)
-                ElseIf Mid(K1, E, 1) = "D" Or Mid(K1, E, 1) = "M" Or Mid(K1, E, 1) = "V" Then
-                    K += CStr(3)
-                ElseIf Mid(K1, E, 1) = "E" Or Mid(K1, E, 1) = "N" Or Mid(K1, E, 1) = "W" Then
-                    K += CStr(4)
-                ElseIf Mid(K1, E, 1) = "F" Or Mid(K1, E, 1) = "O" Or Mid(K1, E, 1) = "X" Then
-                    K += CStr(5)
-                ElseIf Mid(K1, E, 1) = "G" Or Mid(K1, E, 1) = "P" Or Mid(K1, E, 1) = "Y" Then
-                    K += CStr(6)
-                ElseIf Mid(K1, E, 1) = "H" Or Mid(K1, E, 1) = "Q" Or Mid(K1, E, 1) = "Z" Then
-                    K += CStr(7)
-                ElseIf Mid(K1, E, 1) = "I" Or Mid(K1, E, 1) = "R" Then
-                    K += CStr(8)
-                ElseIf Mid(K1, E, 1) = "J" Or Mid(K1, E, 1) = "S" Then
-                    K += CStr(9)
+                If Mid(serial, i, 1) = "A" Then
+                    letterDigits += CStr(0)
+                ElseIf Mid(serial, i, 1) = "B" Or Mid(serial, i, 1) = "K" Or Mid(serial, i, 1) = "T" Then
+                    letterDigits += CStr(1)
+                ElseIf Mid(serial, i, 1) = "C" Or Mid(serial, i, 1) = "L" Or Mid(serial, i, 1) = "U" Then
+                    letterDigits += CStr(2)
+                ElseIf Mid(serial, i, 1) = "D" Or Mid(serial, i, 1) = "M" Or Mid(serial, i, 1) = "V" Then
+                    letterDigits += CStr(3)
+                ElseIf Mid(serial, i, 1) = "E" Or Mid(serial, i, 1) = "N" Or Mid(serial, i, 1) = "W" Then
+                    letterDigits += CStr(4)
+                ElseIf Mid(serial, i, 1) = "F" Or Mid(serial, i, 1) = "O" Or Mid(serial, i, 1) = "X" Then
+                    letterDigits += CStr(5)
+                ElseIf Mid(serial, i, 1) = "G" Or Mid(serial, i, 1) = "P" Or Mid(serial, i, 1) = "Y" Then
+                    letterDigits += CStr(6)
+                ElseIf Mid(serial, i, 1) = "H" Or Mid(serial, i, 1) = "Q" Or Mid(serial, i, 1) = "Z" Then
+                    letterDigits += CStr(7)
+                ElseIf Mid(serial, i, 1) = "I" Or Mid(serial, i, 1) = "R" Then
+                    letterDigits += CStr(8)
+                ElseIf Mid(serial, i, 1) = "J" Or Mid(serial, i, 1) = "S" Then
+                    letterDigits += CStr(9)
                 End If
             End If
         Next
 
         ' Digits come first and letter codes last, so the original character order is lost.
         ' Changing this order, or the table above, changes every key issued so far.
-        Return H + K
+        Return digits + letterDigits
 
     End Function
 
