@@ -46,25 +46,25 @@ Public Class frmRegistrationForm
                 ' Only upper-case A to Z are matched. Any other character adds nothing, so the key
                 ' can be shorter than the serial.
                 If Mid(serial, i, 1) = "A" Then
-                    letterDigits += CStr(0)
+                    letterDigits += "0"
                 ElseIf Mid(serial, i, 1) = "B" Or Mid(serial, i, 1) = "K" Or Mid(serial, i, 1) = "T" Then
-                    letterDigits += CStr(1)
+                    letterDigits += "1"
                 ElseIf Mid(serial, i, 1) = "C" Or Mid(serial, i, 1) = "L" Or Mid(serial, i, 1) = "U" Then
-                    letterDigits += CStr(2)
+                    letterDigits += "2"
                 ElseIf Mid(serial, i, 1) = "D" Or Mid(serial, i, 1) = "M" Or Mid(serial, i, 1) = "V" Then
-                    letterDigits += CStr(3)
+                    letterDigits += "3"
                 ElseIf Mid(serial, i, 1) = "E" Or Mid(serial, i, 1) = "N" Or Mid(serial, i, 1) = "W" Then
-                    letterDigits += CStr(4)
+                    letterDigits += "4"
                 ElseIf Mid(serial, i, 1) = "F" Or Mid(serial, i, 1) = "O" Or Mid(serial, i, 1) = "X" Then
-                    letterDigits += CStr(5)
+                    letterDigits += "5"
                 ElseIf Mid(serial, i, 1) = "G" Or Mid(serial, i, 1) = "P" Or Mid(serial, i, 1) = "Y" Then
-                    letterDigits += CStr(6)
+                    letterDigits += "6"
                 ElseIf Mid(serial, i, 1) = "H" Or Mid(serial, i, 1) = "Q" Or Mid(serial, i, 1) = "Z" Then
-                    letterDigits += CStr(7)
+                    letterDigits += "7"
                 ElseIf Mid(serial, i, 1) = "I" Or Mid(serial, i, 1) = "R" Then
-                    letterDigits += CStr(8)
+                    letterDigits += "8"
                 ElseIf Mid(serial, i, 1) = "J" Or Mid(serial, i, 1) = "S" Then
-                    letterDigits += CStr(9)
+                    letterDigits += "9"
                 End If
             End If
         Next
