@@ -245,8 +245,6 @@ Public Class frmRegistrationForm
         ' A new message on each click, because To.Add on a reused message would add the recipient
         ' again every time.
         mail = New MailMessage()
-        Dim MyName As String() = txtName.Text.Split(","c)
-
 
         ' Key generation and sending are both inside this Try. A bad drive letter and a failed
         ' send both end in the same "Try Again." message.
