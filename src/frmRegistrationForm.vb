@@ -237,11 +237,11 @@ Public Class frmRegistrationForm
     End Sub
 
     Private Sub btnOnline_Click(sender As Object, e As EventArgs) Handles btnOnline.Click
-        Dim SmtpServer As New SmtpClient()
-        SmtpServer.Credentials = New System.Net.NetworkCredential("registration@mail.example", "YOUR_SMTP_PASSWORD")
-        SmtpServer.Port = 587
-        SmtpServer.Host = "smtp.gmail.com"
-        SmtpServer.EnableSsl = True
+        Dim smtp As New SmtpClient()
+        smtp.Credentials = New System.Net.NetworkCredential("registration@mail.example", "YOUR_SMTP_PASSWORD")
+        smtp.Port = 587
+        smtp.Host = "smtp.gmail.com"
+        smtp.EnableSsl = True
         ' A new message on each click, because To.Add on a reused message would add the recipient
         ' again every time.
         mail = New MailMessage()
@@ -261,7 +261,7 @@ Public Class frmRegistrationForm
 
             ' With EnableSsl on port 587, SmtpClient starts TLS after connecting, before it sends
             ' the credentials.
-            SmtpServer.Send(mail)
+            smtp.Send(mail)
             MsgBox("Online Registration Successful.")
         Catch ex As Exception
             MsgBox("Try Again.")
